@@ -36,7 +36,7 @@ Public Class frmLogon
         Dim blnRetValue As Boolean = False
 
         Dim conFB As conFireBird
-        Dim regD As edtRegistryD
+        Dim regD As edtRegistryD.edtRegistryD
 
         Dim strData() As String
         Dim strTmp As String
@@ -106,7 +106,7 @@ Public Class frmLogon
         End If
 
         conFB = New conFireBird(g_strSRV, g_strDBN, g_strUID, g_strPWD, False)
-        regD = New edtRegistryD
+        regD = New edtRegistryD.edtRegistryD
         ' Entries are saved only if the conFireBird constructor does not throw. The password is
         ' never stored.
         regD.gfnc_blnSetRegistry(gC_THIS_PRGID, gC_REG_KEY_SRV, g_strSRV, False)
@@ -118,10 +118,10 @@ Public Class frmLogon
     End Function
 
     Private Sub frmLogon_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim regD As edtRegistryD
+        Dim regD As edtRegistryD.edtRegistryD
         Dim strTmp As String
 
-        regD = New edtRegistryD
+        regD = New edtRegistryD.edtRegistryD
         strTmp = regD.gfnc_strRegistry(gC_THIS_PRGID, gC_REG_KEY_SRV, False)
         If strTmp <> "" Then Me.txtSRV.Text = strTmp
         strTmp = regD.gfnc_strRegistry(gC_THIS_PRGID, gC_REG_KEY_DBN, False)

@@ -60,13 +60,13 @@ Public Class frmOption
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         g_intRowMax = CInt(txtRowMax.Text)
         If g_intRowMax > 65535 Then g_intRowMax = 65535
-        objRegistry.gfnc_blnSetRegistry("putF2E", "intRowMax_CSV", g_intRowMax, False)
+        objRegistry.gfnc_blnSetRegistry("putF2E", "intRowMax", g_intRowMax, False)
 
         g_intFontSize = CInt(txtFontSize.Text)
-        objRegistry.gfnc_blnSetRegistry("putF2E", "intFontSize_CSV", g_intFontSize, False)
+        objRegistry.gfnc_blnSetRegistry("putF2E", "intFontSize", g_intFontSize, False)
 
         g_strPath = txtPath.Text.Trim()
-        objRegistry.gfnc_blnSetRegistry("putF2E", "strPath_CSV", g_strPath, False)
+        objRegistry.gfnc_blnSetRegistry("putF2E", "strPath", g_strPath, False)
 
         ' If no option is checked, g_intScope keeps its previous value but is saved again.
         If True = optUSER.Checked Then

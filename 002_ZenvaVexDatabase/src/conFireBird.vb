@@ -72,8 +72,13 @@ Public Class conFireBird
         m_blnShowError = blnShowError
     End Sub
 
+    ''' <summary>
+    ''' The optional arrays give the SQL's @NAME parameters and their values, matched by index.
+    ''' </summary>
     Public Function gfnc_getDataTable( _
-             ByVal strSQL As String) As DataTable
+             ByVal strSQL As String, _
+             Optional ByVal strParName As String() = Nothing, _
+             Optional ByVal strParValue As String() = Nothing) As DataTable
 
         Dim objCon As FbConnection
         Dim objCmd As FbCommand
@@ -90,6 +95,11 @@ Public Class conFireBird
             objCon.Open()
             Try
                 objCmd = New FbCommand(strSQL, objCon)
+                If strParName IsNot Nothing Then
+                    For intIDX As Integer = 0 To UBound(strParName)
+                        objCmd.Parameters.AddWithValue(strParName(intIDX), strParValue(intIDX))
+                    Next
+                End If
                 objDat = New FbDataAdapter(objCmd)
                 Try
                     objDat.Fill(objDst)
