@@ -6,7 +6,7 @@
 set -e
 cd "$(dirname "$0")/.."
 SUDO=; [ "$(id -u)" = 0 ] || SUDO=sudo
-PACKAGES="mono-complete xvfb firebird3.0-server firebird3.0-utils fonts-ipafont-gothic x11-utils"
+PACKAGES="mono-complete xvfb xauth x11-utils fonts-ipafont-gothic firebird3.0-server firebird3.0-utils"
 if ! dpkg -s $PACKAGES >/dev/null 2>&1; then
     $SUDO apt-get update
     $SUDO env DEBIAN_FRONTEND=noninteractive apt-get install -y $PACKAGES
