@@ -67,6 +67,7 @@ Public Class frmSql
         Dim strName As New List(Of String)
         Dim strValue() As String
         Dim intIDX As Integer
+        Dim intOld As Integer
 
         For Each objMatch As Match In Regex.Matches(Me.txtSQL.Text, "'[^']*'|""[^""]*""|@\w+")
             If objMatch.Value.StartsWith("@") AndAlso Not strName.Contains(objMatch.Value) Then
@@ -80,10 +81,8 @@ Public Class frmSql
 
         ReDim strValue(strName.Count - 1)
         For intIDX = 0 To strName.Count - 1
-            strValue(intIDX) = ""
-            If g_strFieldName IsNot Nothing AndAlso Array.IndexOf(g_strFieldName, strName(intIDX)) >= 0 Then
-                strValue(intIDX) = g_strValue(Array.IndexOf(g_strFieldName, strName(intIDX)))
-            End If
+            intOld = If(g_strFieldName Is Nothing, -1, Array.IndexOf(g_strFieldName, strName(intIDX)))
+            strValue(intIDX) = If(intOld >= 0, g_strValue(intOld), "")
         Next
         g_strFieldName = strName.ToArray
         g_strValue = strValue
