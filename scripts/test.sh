@@ -7,4 +7,4 @@ cd "$(dirname "$0")/.."
 scripts/setup.sh test
 dotnet build tests/ZenvaVex.Tests/ZenvaVex.Tests.vbproj
 cd tests/ZenvaVex.Tests/bin/Debug/net48
-HOME=$(mktemp -d) xvfb-run -a -s "-screen 0 1024x768x24" mono ZenvaVex.Tests.exe
+HOME=$(mktemp -d) timeout 900 xvfb-run -a -s "-screen 0 1024x768x24" mono ZenvaVex.Tests.exe
