@@ -16,7 +16,11 @@ if ! command -v dotnet >/dev/null; then
 fi
 
 # Without systemd the package's init script starts it: fbguard -daemon -forever, on localhost:3050.
-pidof fbguard >/dev/null || $SUDO /etc/init.d/firebird3.0 start
+if ! pidof firebird >/dev/null; then
+    $SUDO /etc/init.d/firebird3.0 start
+    for i in 1 2 3 4 5 6 7 8 9 10; do pidof firebird >/dev/null && break; sleep 1; done
+    sleep 1
+fi
 . /etc/firebird/3.0/SYSDBA.password
 DATA=/var/lib/firebird/3.0/data
 CONF=/etc/firebird/3.0/databases.conf
