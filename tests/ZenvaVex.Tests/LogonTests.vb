@@ -1,5 +1,3 @@
-Imports edtRegistryD
-
 ''' <summary>
 ''' Jobs 1-4 and 9: the logon form and the settings it reads and writes.
 ''' </summary>
@@ -36,7 +34,7 @@ Public Class LogonTests
     Public Sub EmptyUserOrPasswordIsRefusedAndCancelEnds()
         Dim objLogon As New frmLogon
 
-        Using m_objMsg = gfnc_objCloseMessages(m_lstMsg)
+        Using objMsg = gfnc_objCloseMessages(m_lstMsg)
             objLogon.Show()
             objLogon.cmdLogon.PerformClick()
             objLogon.txtUID.Text = gC_UID
