@@ -28,7 +28,7 @@ Public Class frmOption
     End Sub
     Private Sub txtRowMax_LostFocus(sender As Object, e As EventArgs) Handles txtRowMax.LostFocus
         If IsNumeric(txtRowMax.Text) Then
-            txtRowMax.Text = Microsoft.VisualBasic.Format(CInt(txtRowMax.Text), "#,##0")
+            txtRowMax.Text = Microsoft.VisualBasic.Format(Math.Round(CDbl(txtRowMax.Text)), "#,##0")
         End If
     End Sub
     Private Sub txtRowMax_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtRowMax.Validating
@@ -39,8 +39,9 @@ Public Class frmOption
         blnError = False
 
         If IsNumeric(txtRowMax.text) Then
-            ' CInt rounds, so "0.4" becomes 0 and is rejected, while "0.6" becomes 1 and passes.
-            If CInt(txtRowMax.text) <= 0 Then
+            ' Rounded as CInt rounds, so "0.4" becomes 0 and is rejected, while "0.6" becomes 1 and
+            ' passes; as a Double, a value past the Integer range does not overflow.
+            If Math.Round(CDbl(txtRowMax.text)) <= 0 Then
                 blnError = True
             ElseIf CDbl(txtRowMax.text) > 65535 Then
                 blnError = True
@@ -103,7 +104,7 @@ Public Class frmOption
 
         If IsNumeric(txtFontSize.text) Then
             ' "7.6" rounds to 8 and passes, and is saved as 8. "16.4" fails the CDbl check.
-            If CInt(txtFontSize.text) < 8 Then
+            If Math.Round(CDbl(txtFontSize.text)) < 8 Then
                 blnError = True
             ElseIf CDbl(txtFontSize.text) > 16 Then
                 blnError = True

@@ -11,6 +11,8 @@ Public Class frmProperty
     Private Sub frmProperty_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Dim wk_cntIDX As Integer
 
+        If g_strFieldName Is Nothing = True Then Exit Sub
+
         'をし編集領域クリア
         For wk_cntIDX = 0 To UBound(g_strFieldName)
             g_strEdit(wk_cntIDX) = ""
@@ -35,6 +37,9 @@ Public Class frmProperty
                 VScrollBar1.LargeChange = 1
             Else
                 VScrollBar1.LargeChange = UBound(g_strFieldName) - mcst_intLineCNT - mcst_intLineCNT
+                ' The bar stops at Maximum - LargeChange + 1, so the page is added to keep the last
+                ' fields in reach.
+                VScrollBar1.Maximum = VScrollBar1.Maximum + VScrollBar1.LargeChange - 1
             End If
         End If
 
@@ -134,12 +139,16 @@ Public Class frmProperty
                                                                                                      txtProperty10.Validated, _
                                                                                                      txtProperty11.Validated
 
+        If g_strFieldName Is Nothing = True Then Exit Sub
+
         '値をセットする
         g_strEdit(CInt(Mid(sender.Name, sender.Name.Length - 1, 2)) + VScrollBar1.Value) = sender.text.ToString
 
     End Sub
 
     Private Sub VScrollBar1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VScrollBar1.Scroll
+        ' Scroll comes before Value takes the new position, so the rows are drawn from NewValue.
+        VScrollBar1.Value = e.NewValue
         Call msub_setFieldName()
     End Sub
 
@@ -148,10 +157,12 @@ Public Class frmProperty
         Dim wk_cntIDX As Integer
 
         '編集領域を戻す
-        For wk_cntIDX = 0 To UBound(g_strFieldName)
-            ' Values are copied back before Close, because FormClosed clears g_strEdit.
-            g_strValue(wk_cntIDX) = g_strEdit(wk_cntIDX)
-        Next
+        If g_strFieldName IsNot Nothing Then
+            For wk_cntIDX = 0 To UBound(g_strFieldName)
+                ' Values are copied back before Close, because FormClosed clears g_strEdit.
+                g_strValue(wk_cntIDX) = g_strEdit(wk_cntIDX)
+            Next
+        End If
 
         Me.Close()
 

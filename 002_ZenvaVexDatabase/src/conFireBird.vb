@@ -65,6 +65,8 @@ Public Class conFireBird
         m_strConnectString = "data source=[SRV];initial catalog=[DBN];user id=[UID];password=[PWD];" & _
                              "dialect=3;character set=SJIS_0208"
         Dim strSTR As String = m_strConnectString
+        ' Without a server name the database is on this machine.
+        strSTR = strSTR.Replace("[SRV]", "localhost")
         strSTR = strSTR.Replace("[DBN]", strDBN)
         strSTR = strSTR.Replace("[UID]", strUID)
         strSTR = strSTR.Replace("[PWD]", strPWD)
@@ -196,20 +198,23 @@ Public Class conFireBird
     End Function
 
     ''' <summary>
-    ''' Returns True only on commit, so a rollback returns False even when it works. Commit and
-    ''' Rollback are not inside a Try, so their exceptions reach the caller.
+    ''' Returns True only on commit, so a rollback returns False even when it works. Exceptions
+    ''' from Commit and Rollback reach the caller once the connection is closed.
     ''' </summary>
     Public Function gfnc_blnEndTransaction( _
              ByVal blnSuccess As Boolean) As Boolean
 
-        If blnSuccess Then
-            m_objTra.Commit()
-            gfnc_blnEndTransaction = True
-        Else
-            m_objTra.Rollback()
-        End If
-        m_objCmd.Connection.Close()
-        m_objCon.Close()
+        Try
+            If blnSuccess Then
+                m_objTra.Commit()
+                gfnc_blnEndTransaction = True
+            Else
+                m_objTra.Rollback()
+            End If
+        Finally
+            m_objCmd.Connection.Close()
+            m_objCon.Close()
+        End Try
     End Function
 
     ''' <summary>

@@ -66,6 +66,7 @@ Public Class FireBirdTests
     <Fact>
     Public Sub ConnectTellsLiveFromUnreachable()
         Assert.True(m_conFB.gfnc_blnConnect())
+        Assert.True(New conFireBird(gC_DBN, gC_UID, gC_PWD, False).gfnc_blnConnect())
         Assert.False(New conFireBird(gC_SRV, "/nonexistent/none.fdb", gC_UID, gC_PWD, False).gfnc_blnConnect())
     End Sub
 End Class

@@ -105,6 +105,31 @@ Public Class SqlTests
                     End Sub)
         objSql.cmdParameter.PerformClick()
         Assert.Equal({"v1", "v14"}, {g_strValue(0), g_strValue(13)})
+
+        ' End on the bar reaches the last of 30 names, and what is typed there is kept for it.
+        objSql.txtSQL.Text = "SELECT 1 FROM RDB$DATABASE WHERE " & String.Join(" = 1 AND ", Enumerable.Range(1, 30).Select(Function(i) "@P" & i)) & " = 1"
+        gsub_OnForm(Function(f) TypeOf f Is frmProperty, _
+                    Sub(f)
+                        Dim objForm As frmProperty = CType(f, frmProperty)
+                        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance) _
+                            .Invoke(objForm.VScrollBar1, {New KeyEventArgs(Keys.End)})
+                        strSeen = {objForm.lblNo11.Text, objForm.lblFieldName11.Text}
+                        objForm.txtProperty11.Text = "v30"
+                        objForm.ValidateChildren(ValidationConstraints.Visible)
+                        objForm.Button1.PerformClick()
+                    End Sub)
+        objSql.cmdParameter.PerformClick()
+        Assert.Equal({"30", "@P30"}, strSeen)
+        Assert.Equal("v30", g_strValue(29))
+
+        ' Without names, as before the first パラメータ, the dialog still closes.
+        g_strFieldName = Nothing
+        g_strEdit = Nothing
+        Using objForm As New frmProperty
+            objForm.Show()
+            objForm.Button1.PerformClick()
+        End Using
+        Assert.Equal({objSql}, Application.OpenForms.Cast(Of Form))
     End Sub
 
     <Fact>
@@ -118,8 +143,13 @@ Public Class SqlTests
                         Dim objForm As frmOption = CType(f, frmOption)
                         objForm.txtRowMax.Text = "65536"
                         blnValid = objForm.ValidateChildren()
+                        objForm.txtRowMax.Focus()
+                        objForm.txtRowMax.Text = "99999999999"
+                        blnValid = blnValid Or objForm.txtPath.Focus()
                         objForm.txtRowMax.Text = "100"
                         objForm.txtFontSize.Text = "7"
+                        blnValid = blnValid Or objForm.ValidateChildren()
+                        objForm.txtFontSize.Text = "99999999999"
                         blnValid = blnValid Or objForm.ValidateChildren()
                         objForm.txtFontSize.Text = "12"
                         objForm.txtPath.Text = "/tmp"
