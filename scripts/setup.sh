@@ -28,8 +28,7 @@ CONF=/etc/firebird/3.0/databases.conf
 # mk_db ALIAS FILE: the alias, the database with the views, and a sample table owned by ZENVA.
 mk_db() {
     # The server reads databases.conf again only when its time changes, which counts whole seconds.
-    sleep 1
-    grep -q "^$1 " $CONF || echo "$1 = $DATA/$2" | $SUDO tee -a $CONF >/dev/null
+    grep -q "^$1 " $CONF || { sleep 1; echo "$1 = $DATA/$2" | $SUDO tee -a $CONF >/dev/null; }
     echo "CREATE DATABASE 'localhost:$1' DEFAULT CHARACTER SET SJIS_0208;
           CREATE OR ALTER USER ZENVA PASSWORD 'ZENVAPW'; COMMIT;
           GRANT CREATE TABLE TO USER ZENVA; COMMIT;" |
