@@ -13,7 +13,7 @@ Public Class frmProperty
 
         If g_strFieldName Is Nothing = True Then Exit Sub
 
-        'をし編集領域クリア
+        '編集領域クリア
         For wk_cntIDX = 0 To UBound(g_strFieldName)
             g_strEdit(wk_cntIDX) = ""
         Next
@@ -43,7 +43,7 @@ Public Class frmProperty
             End If
         End If
 
-        'をし編集領域初期化
+        '編集領域初期化
         For wk_cntIDX = 0 To UBound(g_strFieldName)
             ' g_strEdit and g_strValue must be at least as long as g_strFieldName, or this
             ' indexing fails.
