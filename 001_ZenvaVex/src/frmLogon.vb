@@ -21,8 +21,8 @@ Public Class frmLogon
         Return System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
     End Function
 
-    Private Sub cmdLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogon.Click
-        If msub_chkConnectString() = True Then
+    Private Sub cmdLogon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogon.Click
+        If mfnc_blnChkConnectString() = True Then
             Call frmSql.Show()
             Me.Close()
         End If
@@ -32,7 +32,7 @@ Public Class frmLogon
         Me.Close()
     End Sub
 
-    Private Function msub_chkConnectString(Optional ByVal strParCON As String = "") As Boolean
+    Private Function mfnc_blnChkConnectString(Optional ByVal strParCON As String = "") As Boolean
         Dim blnRetValue As Boolean = False
 
         Dim conFB As conFireBird
@@ -156,7 +156,7 @@ Public Class frmLogon
             If regD.gfnc_strRegistry(gC_THIS_PRGID, "intScope", False) = Nothing Then
                 g_intScope = 0
             Else
-                g_intScope = regD.gfnc_intRegistry(gC_THIS_PRGID, "intScope", False)
+                g_intScope = regD.gfnc_intRegistry("putF2E", "intScope", False)
             End If
 
             If regD.gfnc_strRegistry(gC_THIS_PRGID, "blnShowView", False) = Nothing Then
@@ -176,7 +176,7 @@ Public Class frmLogon
             ' parsing fails, the form stays open with the error shown.
             g_strCON = Command()
             If g_strCON.Trim.Length > 0 Then
-                If msub_chkConnectString(g_strCON) = True Then
+                If mfnc_blnChkConnectString(g_strCON) = True Then
                     Me.Hide()
                     Call frmSql.Show()
                     Me.Close()
