@@ -132,16 +132,16 @@ Public Class frmLogon
         ' Saved settings are read only on the first logon, so a re-logon keeps the current values.
         If Not g_blnReLogon Then
             ' A stored 0 counts as unset, so 0 cannot be kept as a setting.
-            If regD.gfnc_intRegistry("putF2E", "intRowMax", False) = 0 Then
+            If regD.gfnc_intRegistry(gC_THIS_PRGID, "intRowMax", False) = 0 Then
                 g_intRowMax = 65535
             Else
-                g_intRowMax = regD.gfnc_intRegistry("putF2E", "intRowMax", False)
+                g_intRowMax = regD.gfnc_intRegistry(gC_THIS_PRGID, "intRowMax", False)
             End If
 
-            If regD.gfnc_intRegistry("putF2E", "intFontSize", False) = 0 Then
+            If regD.gfnc_intRegistry(gC_THIS_PRGID, "intFontSize", False) = 0 Then
                 g_intFontSize = 9
             Else
-                g_intFontSize = regD.gfnc_intRegistry("putF2E", "intFontSize", False)
+                g_intFontSize = regD.gfnc_intRegistry(gC_THIS_PRGID, "intFontSize", False)
             End If
 
             ' In VB an empty string equals Nothing, so an empty value also falls back to the
@@ -156,7 +156,7 @@ Public Class frmLogon
             If regD.gfnc_strRegistry(gC_THIS_PRGID, "intScope", False) = Nothing Then
                 g_intScope = 0
             Else
-                g_intScope = regD.gfnc_intRegistry("putF2E", "intScope", False)
+                g_intScope = regD.gfnc_intRegistry(gC_THIS_PRGID, "intScope", False)
             End If
 
             If regD.gfnc_strRegistry(gC_THIS_PRGID, "blnShowView", False) = Nothing Then
