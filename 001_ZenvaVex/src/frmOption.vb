@@ -38,12 +38,12 @@ Public Class frmOption
         strMessage = "入力された値が不正です。" & vbCrLf & "1 ～ 65,535 の数値を入力してください"
         blnError = False
 
-        If IsNumeric(txtRowMax.text) Then
+        If IsNumeric(txtRowMax.Text) Then
             ' Rounded as CInt rounds, so "0.4" becomes 0 and is rejected, while "0.6" becomes 1 and
             ' passes; as a Double, a value past the Integer range does not overflow.
-            If Math.Round(CDbl(txtRowMax.text)) <= 0 Then
+            If Math.Round(CDbl(txtRowMax.Text)) <= 0 Then
                 blnError = True
-            ElseIf CDbl(txtRowMax.text) > 65535 Then
+            ElseIf CDbl(txtRowMax.Text) > 65535 Then
                 blnError = True
             End If
         Else
@@ -102,11 +102,11 @@ Public Class frmOption
         strMessage = "入力された値が不正です。" & vbCrLf & "8 ～ 16 の数値を入力してください"
         blnError = False
 
-        If IsNumeric(txtFontSize.text) Then
+        If IsNumeric(txtFontSize.Text) Then
             ' "7.6" rounds to 8 and passes, and is saved as 8. "16.4" fails the CDbl check.
-            If Math.Round(CDbl(txtFontSize.text)) < 8 Then
+            If Math.Round(CDbl(txtFontSize.Text)) < 8 Then
                 blnError = True
-            ElseIf CDbl(txtFontSize.text) > 16 Then
+            ElseIf CDbl(txtFontSize.Text) > 16 Then
                 blnError = True
             End If
         Else
