@@ -1,5 +1,3 @@
-Imports edtRegistryD.edtRegistryD
-
 ''' <summary>
 ''' Options dialog that loads the shared settings into its controls and, on 設定, writes them back to
 ''' the globals and the registry.
@@ -79,7 +77,7 @@ Public Class frmOption
         End If
         objRegistry.gfnc_blnSetRegistry("putF2E", "intScope", g_intScope, False)
 
-        g_blnShowView = CBool(chkShowView.Checked)
+        g_blnShowView = chkShowView.Checked
         ' The flag is stored as the strings "YES" or "NO", not as a Boolean.
         If g_blnShowView Then
             objRegistry.gfnc_blnSetRegistry("putF2E", "blnShowView", "YES", False)
