@@ -70,7 +70,7 @@ Namespace Global.edtRegistryD
                  ByVal ex As Exception, _
                  ByVal blnShowError As Boolean)
             If blnShowError Then
-                MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, mcst_strMessageTitle)
+                MsgBox(ex.Message, MsgBoxStyle.Critical, mcst_strMessageTitle)
             End If
         End Sub
 

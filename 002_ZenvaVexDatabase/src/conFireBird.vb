@@ -1,5 +1,4 @@
 Imports System.Data
-Imports System.Data.OleDb
 Imports FirebirdSql.Data.FirebirdClient
 
 
@@ -182,12 +181,10 @@ Public Class conFireBird
     Public Function gfnc_blnExecute( _
              ByVal strSQL As String) As Boolean
 
-        Dim intCNT As Integer
-
         Try
             m_objCmd.CommandText = strSQL
             Try
-                intCNT = m_objCmd.ExecuteNonQuery
+                m_objCmd.ExecuteNonQuery()
                 gfnc_blnExecute = True
             Catch ex As Exception
                 msub_ShowMessage(ex)
@@ -227,7 +224,6 @@ Public Class conFireBird
         Dim objCon As FbConnection
         Dim objTra As FbTransaction
         Dim objCmd As FbCommand
-        Dim intCNT As Integer
 
         gfnc_blnTransaction = False
         Try
@@ -248,7 +244,7 @@ Public Class conFireBird
                         Try
                             objCmd.CommandText = strSQL
                             Try
-                                intCNT = objCmd.ExecuteNonQuery
+                                objCmd.ExecuteNonQuery()
                                 ' Commit comes after ExecuteNonQuery, so a failing statement
                                 ' never commits.
                                 objTra.Commit()
@@ -281,7 +277,7 @@ Public Class conFireBird
     Private Sub msub_ShowMessage( _
              ByVal ex As Exception)
         If m_blnShowError Then
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Critical, mcst_strMessageTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Critical, mcst_strMessageTitle)
         End If
 
     End Sub
