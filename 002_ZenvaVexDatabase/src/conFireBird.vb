@@ -47,12 +47,10 @@ Public Class conFireBird
         ' Each placeholder is replaced by plain text substitution with the argument as given.
         m_strConnectString = "data source=[SRV];initial catalog=[DBN];user id=[UID];password=[PWD];" & _
                              "dialect=3;character set=SJIS_0208"
-        Dim strSTR As String = m_strConnectString
-        strSTR = strSTR.Replace("[SRV]", strSRV)
-        strSTR = strSTR.Replace("[DBN]", strDBN)
-        strSTR = strSTR.Replace("[UID]", strUID)
-        strSTR = strSTR.Replace("[PWD]", strPWD)
-        m_strConnectString = strSTR
+        m_strConnectString = m_strConnectString.Replace("[SRV]", strSRV)
+        m_strConnectString = m_strConnectString.Replace("[DBN]", strDBN)
+        m_strConnectString = m_strConnectString.Replace("[UID]", strUID)
+        m_strConnectString = m_strConnectString.Replace("[PWD]", strPWD)
         m_blnShowError = blnShowError
     End Sub
 
@@ -63,13 +61,11 @@ Public Class conFireBird
              Optional ByVal blnShowError As Boolean = False)
         m_strConnectString = "data source=[SRV];initial catalog=[DBN];user id=[UID];password=[PWD];" & _
                              "dialect=3;character set=SJIS_0208"
-        Dim strSTR As String = m_strConnectString
         ' Without a server name the database is on this machine.
-        strSTR = strSTR.Replace("[SRV]", "localhost")
-        strSTR = strSTR.Replace("[DBN]", strDBN)
-        strSTR = strSTR.Replace("[UID]", strUID)
-        strSTR = strSTR.Replace("[PWD]", strPWD)
-        m_strConnectString = strSTR
+        m_strConnectString = m_strConnectString.Replace("[SRV]", "localhost")
+        m_strConnectString = m_strConnectString.Replace("[DBN]", strDBN)
+        m_strConnectString = m_strConnectString.Replace("[UID]", strUID)
+        m_strConnectString = m_strConnectString.Replace("[PWD]", strPWD)
         m_blnShowError = blnShowError
     End Sub
 
