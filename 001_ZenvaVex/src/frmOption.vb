@@ -124,7 +124,7 @@ Public Class frmOption
         strPath = txtPath.Text
 
         If Me.FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            txtPath.Text = FolderBrowserDialog1.SelectedPath.ToString.Trim
+            txtPath.Text = FolderBrowserDialog1.SelectedPath.Trim
         Else
             ' On cancel, the text captured before the dialog opened is put back.
             txtPath.Text = strPath
